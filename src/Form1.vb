@@ -120,7 +120,7 @@ Public Class Form1
         ' New NumberFormatInfo and DateTimeFormatInfo objects start from invariant defaults. Only
         ' the decimal separator, date separator and short date pattern set here differ from those
         ' defaults.
-        Application.CurrentCulture = New Globalization.CultureInfo(NewCulture.Name) With {
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(NewCulture.Name) With {
     .NumberFormat = New NumberFormatInfo() With {.NumberDecimalSeparator = "."},
     .DateTimeFormat = New Globalization.DateTimeFormatInfo() With {.DateSeparator = ".", .ShortDatePattern = "dd.MM.yyyy"}
 }
@@ -349,11 +349,11 @@ Public Class Form1
                 Dim hasFile As Boolean = If(tFile = "", 0, 1)
                 Dim tFileData As String = ""
                 If tFile <> "" Then
-                    ' A tag holding "\" is a full path just picked in the browse dialog, so its
-                    ' bytes are read and only the file name is kept. A tag without "\" is the bare
-                    ' name put there by showEditPanel, so the existing Base64 is taken from the
-                    ' current row.
-                    If tFile.Contains("\") Then
+                    ' A tag holding the directory separator is a full path just picked in the
+                    ' browse dialog, so its bytes are read and only the file name is kept. A tag
+                    ' without it is the bare name put there by showEditPanel, so the existing
+                    ' Base64 is taken from the current row.
+                    If tFile.Contains(IO.Path.DirectorySeparatorChar) Then
 
                         If System.IO.File.Exists(tFile) Then
                             tFileData = Convert.ToBase64String(IO.File.ReadAllBytes(tFile))
@@ -573,8 +573,8 @@ Public Class Form1
             End If
             Combo.SelectedItem = .Cells(4).Value
             If .Cells(5).Value = True Then
-                ' The tag gets the bare file name with no "\". btnCreateNew_Click treats that as
-                ' "keep the stored data".
+                ' The tag gets the bare file name with no directory separator. btnCreateNew_Click
+                ' treats that as "keep the stored data".
                 btnAddFile.Tag = .Cells(6).Value
                 LabelSelectedFile.Text = IO.Path.GetFileName(.Cells(6).Value)
             End If
@@ -588,9 +588,9 @@ Public Class Form1
     End Sub
     Private Sub btnClearFile_Click(sender As Object, e As EventArgs) Handles btnClearFile.Click
 
-        ' Only a stored attachment, which has no "\", is recorded as cleared. Clearing a freshly
-        ' browsed path just forgets it.
-        If btnAddFile.Tag <> "" And Not btnAddFile.Tag.ToString.Contains("\") = True Then
+        ' Only a stored attachment, which has no directory separator, is recorded as cleared.
+        ' Clearing a freshly browsed path just forgets it.
+        If btnAddFile.Tag <> "" And Not btnAddFile.Tag.ToString.Contains(IO.Path.DirectorySeparatorChar) = True Then
             btnClearFile.Tag = btnAddFile.Tag
         Else
             btnClearFile.Tag = ""
@@ -703,10 +703,15 @@ Public Class Form1
             ' The grid's clipboard text is tab-separated, so a paste at A1 spreads it across the
             ' columns.
             Dim pasteData As String = TryCast(DGV.GetClipboardContent().GetData(DataFormats.UnicodeText), String)
+            ' Mono's grid also copies its hidden row header and the hidden columns, so there only the
+            ' five text columns are kept, as the grid copies them on Windows.
+            If pasteData.StartsWith(vbTab) Then pasteData = String.Join(vbLf, pasteData.Split(CChar(vbLf)).Select(Function(l) String.Join(vbTab, l.TrimEnd(CChar(vbCr)).Split(CChar(vbTab)).Skip(1).Take(5))))
             Clipboard.SetText(pasteData, TextDataFormat.UnicodeText)
             ' This restores the designer settings: copy disabled and single selection.
             DGV.ClipboardCopyMode = DataGridViewClipboardCopyMode.Disable
             DGV.MultiSelect = False
+            ' Mono keeps the other rows selected when MultiSelect is turned off.
+            DGV.ClearSelection()
             DGV.Rows(i).Selected = True
 
             WS.Range("A:A").Font.Bold = True
@@ -738,9 +743,9 @@ Public Class Form1
         APP.DisplayAlerts = False
         APP.Visible = True
 
-        Marshal.ReleaseComObject(WS)
-        Marshal.ReleaseComObject(WB)
-        Marshal.ReleaseComObject(APP)
+        If Marshal.IsComObject(WS) Then Marshal.ReleaseComObject(WS)
+        If Marshal.IsComObject(WB) Then Marshal.ReleaseComObject(WB)
+        If Marshal.IsComObject(APP) Then Marshal.ReleaseComObject(APP)
 
         APP = Nothing
         WB = Nothing
@@ -753,9 +758,9 @@ FIN:
         WB.Close(True)
         APP.Quit()
 
-        Marshal.ReleaseComObject(WS)
-        Marshal.ReleaseComObject(WB)
-        Marshal.ReleaseComObject(APP)
+        If Marshal.IsComObject(WS) Then Marshal.ReleaseComObject(WS)
+        If Marshal.IsComObject(WB) Then Marshal.ReleaseComObject(WB)
+        If Marshal.IsComObject(APP) Then Marshal.ReleaseComObject(APP)
 
         APP = Nothing
         WB = Nothing
