@@ -18,7 +18,7 @@ Public Class Application
         Set(value As Boolean)
             mVisible = value
             If value Then
-                For Each WB As Workbook In Workbooks.Open_
+                For Each WB As Workbook In Workbooks.OpenWorkbooks
                     For Each WS As Worksheet In WB.Sheets
                         WS.Show()
                     Next
@@ -28,12 +28,12 @@ Public Class Application
     End Property
 
     Public Sub Quit()
-        Workbooks.Open_.Clear()
+        Workbooks.OpenWorkbooks.Clear()
     End Sub
 End Class
 
 Public Class Workbooks
-    Friend ReadOnly Open_ As New List(Of Workbook)
+    Friend ReadOnly OpenWorkbooks As New List(Of Workbook)
 
     ''' <summary>
     ''' Reads the sheet names of the workbook at Path from its xl/workbook.xml. Fails when the file
@@ -50,7 +50,7 @@ Public Class Workbooks
                 Next
             End Using
         End Using
-        Open_.Add(WB)
+        OpenWorkbooks.Add(WB)
         Return WB
     End Function
 End Class
@@ -70,7 +70,7 @@ Public Class Workbook
     End Function
 
     Public Sub Close(SaveChanges As Boolean)
-        Owner.Open_.Remove(Me)
+        Owner.OpenWorkbooks.Remove(Me)
     End Sub
 End Class
 
