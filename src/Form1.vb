@@ -850,6 +850,8 @@ FIN:
         ' change.
         LoadSettings()
         CheckExpiration()
+        ' Mono does not repaint a row when its DefaultCellStyle changes.
+        DGV.Invalidate()
     End Sub
 
     ''' <summary>
