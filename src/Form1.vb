@@ -129,7 +129,7 @@ Public Class Form1
 
         If System.IO.File.Exists(SettingsFilePath) Then
 
-            Dim SettingText() As String = IO.File.ReadAllLines(SettingsFilePath, System.Text.Encoding.Default)
+            Dim SettingText() As String = IO.File.ReadAllLines(SettingsFilePath, System.Text.Encoding.UTF8)
 
             For Each item As String In SettingText
                 If item.Contains("=") AndAlso item.StartsWith("IsCustomLabel") Then
