@@ -6,7 +6,7 @@ Public Class Form1
 
     Dim TableFile As String = Application.StartupPath & "\TableData.bin"
     Dim SettingsFilePath As String = Application.StartupPath & "\Settings.ini"
-    Dim FilesToDeletOnExit As New List(Of String)
+    Dim FilesToDeleteOnExit As New List(Of String)
     Dim APP As Object
     Dim WB As Object
     Dim WS As Object
@@ -81,8 +81,8 @@ Public Class Form1
     ''' file is left behind.
     ''' </summary>
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If FilesToDeletOnExit.Count Then
-            For Each fName As String In FilesToDeletOnExit
+        If FilesToDeleteOnExit.Count Then
+            For Each fName As String In FilesToDeleteOnExit
                 If IO.File.Exists(fName) Then
                     Try
                         IO.File.Delete(fName)
@@ -175,9 +175,9 @@ Public Class Form1
         End If
 
         If IsCustomLabel Then
-            Hide_StabdardLabels()
+            Hide_StandardLabels()
         Else
-            Show_StabdardLabels()
+            Show_StandardLabels()
         End If
 
         CheckExpiration()
@@ -633,7 +633,7 @@ Public Class Form1
                 IO.File.WriteAllBytes(tFFF, Base)
                 If IO.File.Exists(tFFF) Then
                     Process.Start(tFFF)
-                    FilesToDeletOnExit.Add(tFFF)
+                    FilesToDeleteOnExit.Add(tFFF)
                 Else
                     MsgBox("Cannot export selected file." & vbNewLine &
                            "Please contact to author for assistance.", MsgBoxStyle.Exclamation)
@@ -657,7 +657,7 @@ Public Class Form1
         GC.Collect()
     End Sub
 
-    Sub Hide_StabdardLabels()
+    Sub Hide_StandardLabels()
         UnlimitedNotice.Visible = False
         OneYearNotice.Visible = False
         OneMonthNotice.Visible = False
@@ -666,7 +666,7 @@ Public Class Form1
         CustomNotice.Visible = True
     End Sub
 
-    Sub Show_StabdardLabels()
+    Sub Show_StandardLabels()
         UnlimitedNotice.Visible = True
         OneYearNotice.Visible = True
         OneMonthNotice.Visible = True
@@ -679,7 +679,7 @@ Public Class Form1
 
         Dim tFN As String = IO.Path.GetTempPath & String.Format("\List of Documents{0}.xltx", Now.ToString("ddmmyyyyhhmmss"))
         IO.File.WriteAllBytes(tFN, My.Resources.Excel)
-        FilesToDeletOnExit.Add(tFN)
+        FilesToDeleteOnExit.Add(tFN)
 
         Try
             OpenExcelObject(tFN, "List of Documents")
