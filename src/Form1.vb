@@ -205,26 +205,26 @@ Public Class Form1
                 Combo.Items.AddRange(AllTableData(0).Split(CChar("|")))
 
                 For i As Integer = 1 To AllTableData.Length - 1
-                    Dim ddd() As String = AllTableData(i).Split(CChar("|"))
+                    Dim tFields() As String = AllTableData(i).Split(CChar("|"))
 
-                    Dim tDocName As String = ddd(0)
-                    Dim tDocSerial As String = ddd(1)
-                    Dim tDateIssued As String = ddd(2)
-                    Dim tDateExpire As String = ddd(3)
-                    Dim tDocGroup As String = ddd(4)
+                    Dim tDocName As String = tFields(0)
+                    Dim tDocSerial As String = tFields(1)
+                    Dim tDateIssued As String = tFields(2)
+                    Dim tDateExpire As String = tFields(3)
+                    Dim tDocGroup As String = tFields(4)
 
                     Dim hasFile As Boolean
                     Dim tFileName As String = ""
                     Dim tFileData As String = ""
 
-                    If ddd(5).StartsWith("True") = True Then
+                    If tFields(5).StartsWith("True") = True Then
 
                         hasFile = True
-                        tFileName = ddd(5).Split(CChar("="))(1)
+                        tFileName = tFields(5).Split(CChar("="))(1)
                         ' A row with only six fields still loads, with empty file data. The check
                         ' further down then clears its HasFile flag.
                         Try
-                            tFileData = ddd(6)
+                            tFileData = tFields(6)
                         Catch
                             tFileData = ""
                         End Try
@@ -627,13 +627,13 @@ Public Class Form1
                 ' The attachment is written to the temp folder under its stored name, replacing
                 ' any file of that name. It is deleted on close, and writing fails while that file
                 ' is open in another program.
-                Dim tFFF As String = (IO.Path.GetTempPath & DGV.CurrentRow.Cells(6).Value)
+                Dim tTempFile As String = (IO.Path.GetTempPath & DGV.CurrentRow.Cells(6).Value)
                 Dim Base As Byte() = Convert.FromBase64String(DGV.CurrentRow.Cells(7).Value)
 
-                IO.File.WriteAllBytes(tFFF, Base)
-                If IO.File.Exists(tFFF) Then
-                    Process.Start(tFFF)
-                    FilesToDeleteOnExit.Add(tFFF)
+                IO.File.WriteAllBytes(tTempFile, Base)
+                If IO.File.Exists(tTempFile) Then
+                    Process.Start(tTempFile)
+                    FilesToDeleteOnExit.Add(tTempFile)
                 Else
                     MsgBox("Cannot export selected file." & vbNewLine &
                            "Please contact to author for assistance.", MsgBoxStyle.Exclamation)
